@@ -209,7 +209,7 @@ Public Class FrmNotes
     End Sub
 
     Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
-        Dim regForm As New FrmRegistration()
+        Dim regForm As New FrmExpiration()
         regForm.Show()
         regForm.TopMost = True
     End Sub
