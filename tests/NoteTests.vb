@@ -39,4 +39,71 @@ Public Class NoteTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub NewMakesAnEmptyNoteOfTheGivenNameAndAnEmptyNameNone()
+        Using frm As FrmNotes = OpenNotes()
+            Answer(Type("Groceries"))
+            frm.MnuFileNew.PerformClick()
+            Assert.Equal(0, New FileInfo(StrDocPath + "Groceries.rtf").Length)
+            Assert.Equal({"Groceries"}, ListedNotes(frm))
+
+            Answer(Type(""))
+            frm.MenuItem3.PerformClick()
+            Assert.Single(Directory.GetFiles(StrDocPath))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OpenHandsTheQuotedNotePathToWrite()
+        Dim bin As String = NewFolder()
+        File.WriteAllText(bin + "write.exe", "#!/bin/sh" + vbLf + "echo ""$1"" > ""$0.tmp"" && mv ""$0.tmp"" ""$0.out""" + vbLf)
+        Process.Start("chmod", "+x " + bin + "write.exe").WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", bin + Path.PathSeparator + Environment.GetEnvironmentVariable("PATH"))
+        Using frm As FrmNotes = OpenNotes("My list.rtf")
+            frm.FileList.SelectedItem = "My list"
+            frm.MnuFileOpen.PerformClick()
+            For i As Integer = 1 To 100
+                If File.Exists(bin + "write.exe.out") Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Assert.Equal(StrDocPath + "My list.rtf" + vbLf, File.ReadAllText(bin + "write.exe.out"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DeleteRemovesTheSelectedNoteOnYesOnly()
+        Using frm As FrmNotes = OpenNotes("Keep.rtf", "Drop.rtf")
+            frm.FileList.SelectedItem = "Keep"
+            Answer(Reply(DialogResult.No))
+            Raise(frm.FileList, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+            Assert.Equal({"Drop", "Keep"}, ListedNotes(frm))
+
+            frm.FileList.SelectedItem = "Drop"
+            Answer(Reply(DialogResult.Yes))
+            frm.MnuFileDelete.PerformClick()
+            Assert.Equal({"Keep.rtf"}, Directory.GetFiles(StrDocPath).Select(Function(f) Path.GetFileName(f)))
+            Assert.Equal({"Keep"}, ListedNotes(frm))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DroppedFilesAreCopiedInAsNotes()
+        Dim outside As String = NewFolder()
+        File.WriteAllText(outside + "a.txt", "alpha")
+        WriteNote(outside, "b.rtf")
+        Using frm As FrmNotes = OpenNotes()
+            Assert.True(frm.FileList.AllowDrop)
+            Dim text As New DragEventArgs(New DataObject(DataFormats.Text, "a.txt"), 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
+            Raise(frm.FileList, "OnDragEnter", text)
+            Assert.Equal(DragDropEffects.None, text.Effect)
+
+            Dim files As New DragEventArgs(New DataObject(DataFormats.FileDrop, {outside + "a.txt", outside + "b.rtf"}), 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
+            Raise(frm.FileList, "OnDragEnter", files)
+            Assert.Equal(DragDropEffects.Copy, files.Effect)
+            Raise(frm.FileList, "OnDragDrop", files)
+            Assert.Equal("alpha", File.ReadAllText(StrDocPath + "a.rtf"))
+            Assert.Equal({"a", "b"}, ListedNotes(frm))
+        End Using
+    End Sub
+
 End Class
