@@ -240,9 +240,10 @@ Public Class FrmNotes
 
         Select Case ansSave
             Case vbYes
-                ' The new path is saved first, but StrDocPath still holds the old folder until
-                ' BuildList rereads the registry, so the copy below reads from the old location.
-                fnSaveRegKey(enRegRoot.HKEY_LOCAL_MACHINE, "Software\DorroVex\NoteCentral", "NotePath", strFolder)
+                ' The new path is saved first, ending with a separator as the note paths built from
+                ' it need, but StrDocPath still holds the old folder until BuildList rereads the
+                ' registry, so the copy below reads from the old location.
+                fnSaveRegKey(enRegRoot.HKEY_LOCAL_MACHINE, "Software\DorroVex\NoteCentral", "NotePath", strFolder + Path.DirectorySeparatorChar)
                 FileArray = Directory.GetFiles(StrDocPath, "*")
                 RetInt = FileArray.Length
                 For cnt = 0 To RetInt - 1

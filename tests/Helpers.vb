@@ -62,6 +62,17 @@ Module Helpers
                End Sub
     End Function
 
+    ' Sets the folder browser's choice, as a click in its tree does, and accepts it. Mono's tree
+    ' reaches only folders below the desktop, so the choice goes to the dialog that it serves.
+    Function Choose(ByVal folder As String) As Action(Of Form)
+        Return Sub(dlg)
+                   Dim tree As TreeView = dlg.Controls.OfType(Of TreeView)().Single()
+                   Dim browser As Object = tree.GetType().GetField("parentDialog", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(tree)
+                   CType(browser, FolderBrowserDialog).SelectedPath = folder
+                   dlg.AcceptButton.PerformClick()
+               End Sub
+    End Function
+
     ' Raises a control's event as the user's action does, through its protected On... method.
     Sub Raise(ByVal ctl As Control, ByVal method As String, ByVal e As EventArgs)
         ctl.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctl, {e})

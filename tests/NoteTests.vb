@@ -106,4 +106,25 @@ Public Class NoteTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub RelocateCopiesTheNotesOnYesAndKeepsThemReachable()
+        Using frm As FrmNotes = OpenNotes("Shopping.rtf", "todo.txt")
+            Dim oldPath As String = StrDocPath
+            ' The browser returns a folder without a trailing separator.
+            Dim newNotes As String = NewFolder().TrimEnd(Path.DirectorySeparatorChar)
+            Answer(Choose(newNotes), Reply(DialogResult.No))
+            frm.MenuItem6.PerformClick()
+            Assert.Equal(oldPath, fnGetRegKey(enRegRoot.HKEY_LOCAL_MACHINE, KeyName, "NotePath"))
+            Assert.Empty(Directory.GetFiles(newNotes))
+
+            Answer(Choose(newNotes), Reply(DialogResult.Yes), Reply(DialogResult.OK))
+            frm.MenuItem6.PerformClick()
+            Assert.Equal(newNotes + Path.DirectorySeparatorChar, fnGetRegKey(enRegRoot.HKEY_LOCAL_MACHINE, KeyName, "NotePath"))
+            Assert.Equal({"Shopping.rtf", "todo.rtf"}, Directory.GetFiles(newNotes).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
+            Assert.Equal({"Shopping", "todo"}, ListedNotes(frm))
+            frm.FileList.SelectedItem = "Shopping"
+            Assert.Equal("Text of Shopping.rtf", frm.TxtClipboard.Text)
+        End Using
+    End Sub
+
 End Class
