@@ -4,7 +4,7 @@ Imports System.Reflection
 ' answers to the modal dialogs it raises, and a user's actions on its controls.
 Module Helpers
 
-    Public Const KeyName As String = "Software\Dorrovex\NoteCentral"
+    Public ReadOnly KeyName As String = "Software\Dorrovex\NoteCentral"
 
     Sub New()
         ' Mono reads this once, at the first use of the registry.
