@@ -191,7 +191,10 @@ Public Class FrmNotes
                 filetypes = e.Data.GetData(DataFormats.FileDrop)
                 If Count > UBound(filetypes) Then Exit For
                 fileName = FileNameWithoutExtension(filetypes(Count))
-                FileCopy(filetypes(Count), StrDocPath & fileName & ".rtf")
+                ' A note of the same name is replaced only when the user agrees.
+                If Not File.Exists(StrDocPath & fileName & ".rtf") OrElse MsgBox("A note named " + fileName + " already exists. Do you want to replace it?", vbQuestion + vbYesNo, "Replace Note?") = vbYes Then
+                    FileCopy(filetypes(Count), StrDocPath & fileName & ".rtf")
+                End If
             End If
             NumItems = 0
             Call BuildList()
@@ -244,11 +247,10 @@ Public Class FrmNotes
                 ' it need, but StrDocPath still holds the old folder until BuildList rereads the
                 ' registry, so the copy below reads from the old location.
                 fnSaveRegKey(enRegRoot.HKEY_LOCAL_MACHINE, "Software\DorroVex\NoteCentral", "NotePath", strFolder + Path.DirectorySeparatorChar)
-                FileArray = Directory.GetFiles(StrDocPath, "*")
+                FileArray = Directory.GetFiles(StrDocPath, "*" + StrExt)
                 RetInt = FileArray.Length
                 For cnt = 0 To RetInt - 1
-                    ' Files are copied, not moved, so the originals stay in the old folder. Every
-                    ' file is given an ".rtf" extension whatever its own extension was, and a
+                    ' Notes are copied, not moved, so the originals stay in the old folder. A
                     ' separator is added because the chosen folder may not end with one.
                     FileCopy(FileArray.GetValue(cnt), strFolder + "\" + FileNameWithoutExtension(FileArray.GetValue(cnt)) + ".rtf")
                 Next

@@ -103,6 +103,12 @@ Public Class NoteTests
             Raise(frm.FileList, "OnDragDrop", files)
             Assert.Equal("alpha", File.ReadAllText(StrDocPath + "a.rtf"))
             Assert.Equal({"a", "b"}, ListedNotes(frm))
+
+            ' A note of the same name is replaced only on Yes.
+            File.WriteAllText(outside + "a.txt", "beta")
+            Answer(Reply(DialogResult.No), Reply(DialogResult.Yes))
+            Raise(frm.FileList, "OnDragDrop", files)
+            Assert.Equal("alpha", File.ReadAllText(StrDocPath + "a.rtf"))
         End Using
     End Sub
 
@@ -120,8 +126,8 @@ Public Class NoteTests
             Answer(Choose(newNotes), Reply(DialogResult.Yes), Reply(DialogResult.OK))
             frm.MenuItem6.PerformClick()
             Assert.Equal(newNotes + Path.DirectorySeparatorChar, fnGetRegKey(enRegRoot.HKEY_LOCAL_MACHINE, KeyName, "NotePath"))
-            Assert.Equal({"Shopping.rtf", "todo.rtf"}, Directory.GetFiles(newNotes).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
-            Assert.Equal({"Shopping", "todo"}, ListedNotes(frm))
+            Assert.Equal({"Shopping.rtf"}, Directory.GetFiles(newNotes).Select(Function(f) Path.GetFileName(f)))
+            Assert.Equal({"Shopping"}, ListedNotes(frm))
             frm.FileList.SelectedItem = "Shopping"
             Assert.Equal("Text of Shopping.rtf", frm.TxtClipboard.Text)
         End Using
