@@ -11,7 +11,7 @@ Public Class FrmExpiration
 
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblWeb.LinkClicked
+    Private Sub lblWeb_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblWeb.LinkClicked
         ' The label's visible text is the address opened, so editing it changes the target.
         Process.Start(lblWeb.Text)
     End Sub

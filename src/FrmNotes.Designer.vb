@@ -27,7 +27,7 @@ Partial Class FrmNotes
     Friend WithEvents MnuFile As System.Windows.Forms.MenuItem
     Friend WithEvents MnuFileNew As System.Windows.Forms.MenuItem
     Friend WithEvents MainMenu As System.Windows.Forms.MainMenu
-    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+    Friend WithEvents MnuFileSeparator As System.Windows.Forms.MenuItem
     Friend WithEvents MnuFileOpen As System.Windows.Forms.MenuItem
     Friend WithEvents MnuFileExit As System.Windows.Forms.MenuItem
     Friend WithEvents MnuFileDelete As System.Windows.Forms.MenuItem
@@ -44,11 +44,11 @@ Partial Class FrmNotes
     Friend WithEvents MnuHelpSupport As System.Windows.Forms.MenuItem
     Friend WithEvents LblNote As System.Windows.Forms.Label
     Friend WithEvents TxtClipboard As System.Windows.Forms.RichTextBox
-    Friend WithEvents MenuItem5 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem6 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem4 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
+    Friend WithEvents MnuHelpRegister As System.Windows.Forms.MenuItem
+    Friend WithEvents MnuFileRelocate As System.Windows.Forms.MenuItem
+    Friend WithEvents MnuCDelete As System.Windows.Forms.MenuItem
+    Friend WithEvents MnuCSeparator As System.Windows.Forms.MenuItem
+    Friend WithEvents MnuCNew As System.Windows.Forms.MenuItem
     Friend WithEvents CMenu As System.Windows.Forms.ContextMenu
     Friend WithEvents FldrBrowse As System.Windows.Forms.OpenFileDialog
     Friend WithEvents MnuCExplore As System.Windows.Forms.MenuItem
@@ -60,22 +60,22 @@ Partial Class FrmNotes
         Me.MnuFileDelete = New System.Windows.Forms.MenuItem
         Me.MnuFileNew = New System.Windows.Forms.MenuItem
         Me.MnuFileOpen = New System.Windows.Forms.MenuItem
-        Me.MenuItem6 = New System.Windows.Forms.MenuItem
-        Me.MenuItem2 = New System.Windows.Forms.MenuItem
+        Me.MnuFileRelocate = New System.Windows.Forms.MenuItem
+        Me.MnuFileSeparator = New System.Windows.Forms.MenuItem
         Me.MnuFileExit = New System.Windows.Forms.MenuItem
         Me.MnuHelp = New System.Windows.Forms.MenuItem
         Me.MnuHelpAbout = New System.Windows.Forms.MenuItem
         Me.MnuHelpSupport = New System.Windows.Forms.MenuItem
-        Me.MenuItem5 = New System.Windows.Forms.MenuItem
+        Me.MnuHelpRegister = New System.Windows.Forms.MenuItem
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.LblTrans = New System.Windows.Forms.Label
         Me.TBar = New System.Windows.Forms.TrackBar
         Me.ChkTop = New System.Windows.Forms.CheckBox
         Me.FileList = New System.Windows.Forms.ListBox
         Me.CMenu = New System.Windows.Forms.ContextMenu
-        Me.MenuItem1 = New System.Windows.Forms.MenuItem
-        Me.MenuItem4 = New System.Windows.Forms.MenuItem
-        Me.MenuItem3 = New System.Windows.Forms.MenuItem
+        Me.MnuCDelete = New System.Windows.Forms.MenuItem
+        Me.MnuCSeparator = New System.Windows.Forms.MenuItem
+        Me.MnuCNew = New System.Windows.Forms.MenuItem
         Me.MnuCExplore = New System.Windows.Forms.MenuItem
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.LblNote = New System.Windows.Forms.Label
@@ -94,7 +94,7 @@ Partial Class FrmNotes
         'MnuFile
         '
         Me.MnuFile.Index = 0
-        Me.MnuFile.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MnuFileDelete, Me.MnuFileNew, Me.MnuFileOpen, Me.MenuItem6, Me.MenuItem2, Me.MnuFileExit})
+        Me.MnuFile.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MnuFileDelete, Me.MnuFileNew, Me.MnuFileOpen, Me.MnuFileRelocate, Me.MnuFileSeparator, Me.MnuFileExit})
         Me.MnuFile.Text = "&File"
         '
         'MnuFileDelete
@@ -112,15 +112,15 @@ Partial Class FrmNotes
         Me.MnuFileOpen.Index = 2
         Me.MnuFileOpen.Text = "&Open"
         '
-        'MenuItem6
+        'MnuFileRelocate
         '
-        Me.MenuItem6.Index = 3
-        Me.MenuItem6.Text = "&Relocate"
+        Me.MnuFileRelocate.Index = 3
+        Me.MnuFileRelocate.Text = "&Relocate"
         '
-        'MenuItem2
+        'MnuFileSeparator
         '
-        Me.MenuItem2.Index = 4
-        Me.MenuItem2.Text = "-"
+        Me.MnuFileSeparator.Index = 4
+        Me.MnuFileSeparator.Text = "-"
         '
         'MnuFileExit
         '
@@ -130,7 +130,7 @@ Partial Class FrmNotes
         'MnuHelp
         '
         Me.MnuHelp.Index = 1
-        Me.MnuHelp.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MnuHelpAbout, Me.MnuHelpSupport, Me.MenuItem5})
+        Me.MnuHelp.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MnuHelpAbout, Me.MnuHelpSupport, Me.MnuHelpRegister})
         Me.MnuHelp.Text = "&Help"
         '
         'MnuHelpAbout
@@ -143,10 +143,10 @@ Partial Class FrmNotes
         Me.MnuHelpSupport.Index = 1
         Me.MnuHelpSupport.Text = "&Support"
         '
-        'MenuItem5
+        'MnuHelpRegister
         '
-        Me.MenuItem5.Index = 2
-        Me.MenuItem5.Text = "&Register Note Central"
+        Me.MnuHelpRegister.Index = 2
+        Me.MnuHelpRegister.Text = "&Register Note Central"
         '
         'GroupBox1
         '
@@ -202,22 +202,22 @@ Partial Class FrmNotes
         '
         'CMenu
         '
-        Me.CMenu.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem1, Me.MenuItem4, Me.MenuItem3, Me.MnuCExplore})
+        Me.CMenu.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MnuCDelete, Me.MnuCSeparator, Me.MnuCNew, Me.MnuCExplore})
         '
-        'MenuItem1
+        'MnuCDelete
         '
-        Me.MenuItem1.Index = 0
-        Me.MenuItem1.Text = "&Delete"
+        Me.MnuCDelete.Index = 0
+        Me.MnuCDelete.Text = "&Delete"
         '
-        'MenuItem4
+        'MnuCSeparator
         '
-        Me.MenuItem4.Index = 1
-        Me.MenuItem4.Text = "-"
+        Me.MnuCSeparator.Index = 1
+        Me.MnuCSeparator.Text = "-"
         '
-        'MenuItem3
+        'MnuCNew
         '
-        Me.MenuItem3.Index = 2
-        Me.MenuItem3.Text = "&New"
+        Me.MnuCNew.Index = 2
+        Me.MnuCNew.Text = "&New"
         '
         'MnuCExplore
         '

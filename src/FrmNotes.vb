@@ -157,7 +157,7 @@ Public Class FrmNotes
         End Select
     End Sub
 
-    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
+    Private Sub MnuCDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuCDelete.Click
         Call DeleteNote()
     End Sub
 
@@ -175,7 +175,7 @@ Public Class FrmNotes
         Call BuildList()
     End Sub
 
-    Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
+    Private Sub MnuCNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuCNew.Click
         Call AddNote()
     End Sub
 
@@ -211,7 +211,7 @@ Public Class FrmNotes
         End If
     End Sub
 
-    Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
+    Private Sub MnuHelpRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuHelpRegister.Click
         Dim regForm As New FrmExpiration()
         regForm.Show()
         regForm.TopMost = True
@@ -225,7 +225,7 @@ Public Class FrmNotes
         GetFileExtension = Path.GetExtension(FullPath)
     End Function
 
-    Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
+    Private Sub MnuFileRelocate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuFileRelocate.Click
     
         Dim strFolder As String
         Dim ansSave As Long
@@ -278,7 +278,7 @@ Public Class FrmNotes
 
     End Function
 
-    Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuCExplore.Click
+    Private Sub MnuCExplore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuCExplore.Click
         System.Diagnostics.Process.Start(StrDocPath)
     End Sub
 

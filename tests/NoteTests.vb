@@ -48,7 +48,7 @@ Public Class NoteTests
             Assert.Equal({"Groceries"}, ListedNotes(frm))
 
             Answer(Type(""))
-            frm.MenuItem3.PerformClick()
+            frm.MnuCNew.PerformClick()
             Assert.Single(Directory.GetFiles(StrDocPath))
         End Using
     End Sub
@@ -119,12 +119,12 @@ Public Class NoteTests
             ' The browser returns a folder without a trailing separator.
             Dim newNotes As String = NewFolder().TrimEnd(Path.DirectorySeparatorChar)
             Answer(Choose(newNotes), Reply(DialogResult.No))
-            frm.MenuItem6.PerformClick()
+            frm.MnuFileRelocate.PerformClick()
             Assert.Equal(oldPath, fnGetRegKey(enRegRoot.HKEY_LOCAL_MACHINE, KeyName, "NotePath"))
             Assert.Empty(Directory.GetFiles(newNotes))
 
             Answer(Choose(newNotes), Reply(DialogResult.Yes), Reply(DialogResult.OK))
-            frm.MenuItem6.PerformClick()
+            frm.MnuFileRelocate.PerformClick()
             Assert.Equal(newNotes + Path.DirectorySeparatorChar, fnGetRegKey(enRegRoot.HKEY_LOCAL_MACHINE, KeyName, "NotePath"))
             Assert.Equal({"Shopping.rtf"}, Directory.GetFiles(newNotes).Select(Function(f) Path.GetFileName(f)))
             Assert.Equal({"Shopping"}, ListedNotes(frm))

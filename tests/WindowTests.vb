@@ -34,7 +34,7 @@ Public Class WindowTests
     <Fact>
     Public Sub RegisterOpensThePurchaseForm()
         Using frm As FrmNotes = OpenNotes()
-            frm.MenuItem5.PerformClick()
+            frm.MnuHelpRegister.PerformClick()
             Using purchase As FrmExpiration = Application.OpenForms.OfType(Of FrmExpiration)().Single()
                 Assert.True(purchase.Visible)
             End Using
