@@ -25,9 +25,7 @@ Public Class FrmNotes
             TBar.Enabled = False
         End If
         BuildList()
-        ' CheckState is converted to Boolean: Unchecked (0) gives False, and any other state gives
-        ' True.
-        Me.TopMost = Me.ChkTop.CheckState
+        Me.TopMost = Me.ChkTop.Checked
         Me.Refresh()
     End Sub
 
@@ -87,7 +85,7 @@ Public Class FrmNotes
     Private Sub TBar_Scroll_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles TBar.Scroll
         ' The trackbar runs from 25 to 100, so opacity stays between 0.25 and 1.0; for example, 60
         ' gives 0.6.
-        Me.Opacity = ((TBar.Value) * 0.01)
+        Me.Opacity = TBar.Value * 0.01
         Me.Refresh()
     End Sub
 
@@ -122,7 +120,7 @@ Public Class FrmNotes
     End Sub
 
     Private Sub ChkTop_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkTop.CheckedChanged
-        Me.TopMost = Me.ChkTop.CheckState
+        Me.TopMost = Me.ChkTop.Checked
         Me.Refresh()
     End Sub
 
@@ -202,9 +200,7 @@ Public Class FrmNotes
     End Sub
 
     Private Sub FileList_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FileList.DragEnter
-        ' GetDataPresent's Boolean is turned into the text "True" or "False", which the If
-        ' converts back to a Boolean, so only file drops allow the copy effect.
-        If e.Data.GetDataPresent(DataFormats.FileDrop).ToString Then
+        If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             e.Effect = DragDropEffects.Copy
         Else
             e.Effect = DragDropEffects.None
