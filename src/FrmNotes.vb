@@ -54,7 +54,6 @@ Public Class FrmNotes
 
     Private Sub BuildList()
         'Read all Files in the NOTES directory and Fill list.
-        Dim RetInt As Integer
         Dim cnt As Integer
 
         ' The path is reread on every rebuild, so the list follows a relocated NotePath.
@@ -62,15 +61,14 @@ Public Class FrmNotes
 
         'Clear Note List
         FileList.Items.Clear()
-        Dim Files As Array = Directory.GetFiles(StrDocPath, "*")
+        Dim Files() As String = Directory.GetFiles(StrDocPath, "*")
 
-        RetInt = Files.Length
         'Start Get filenames with an "rtf" extension
         On Error Resume Next
         'Adds Note Titles to the list
-        For cnt = 0 To RetInt - 1
-            StrFileName = FileNameWithoutExtension(Files.GetValue(cnt))
-            StrExtension = GetFileExtension(Files.GetValue(cnt))
+        For cnt = 0 To Files.Length - 1
+            StrFileName = FileNameWithoutExtension(Files(cnt))
+            StrExtension = GetFileExtension(Files(cnt))
             ' Only files with exactly the ".rtf" extension are listed.
             If StrExtension = ".rtf" Then FileList.Items.Add(StrFileName)
         Next
@@ -178,13 +176,12 @@ Public Class FrmNotes
     End Sub
 
     Private Sub FileList_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FileList.DragDrop
-        Dim Count As Integer = 0
-        Dim NumItems As Integer
+        Dim Count As Integer
         Dim fileName As String
         Dim filetypes() As String
         ' At most 51 dropped files are handled (indexes 0 to 50). The loop leaves early once the
         ' index passes the last dropped file.
-        For Count = Count To 50
+        For Count = 0 To 50
             If e.Data.GetDataPresent(DataFormats.FileDrop) Then
                 filetypes = e.Data.GetData(DataFormats.FileDrop)
                 If Count > UBound(filetypes) Then Exit For
@@ -194,7 +191,6 @@ Public Class FrmNotes
                     FileCopy(filetypes(Count), StrDocPath & fileName & ".rtf")
                 End If
             End If
-            NumItems = 0
             Call BuildList()
         Next
     End Sub
@@ -225,8 +221,7 @@ Public Class FrmNotes
     
         Dim strFolder As String
         Dim ansSave As Long
-        Dim FileArray As Array
-        Dim RetInt As Integer
+        Dim FileArray() As String
         Dim cnt As Integer
 
         strFolder = GetFolderPath()
@@ -244,11 +239,10 @@ Public Class FrmNotes
                 ' registry, so the copy below reads from the old location.
                 fnSaveRegKey(enRegRoot.HKEY_LOCAL_MACHINE, "Software\DorroVex\NoteCentral", "NotePath", strFolder + Path.DirectorySeparatorChar)
                 FileArray = Directory.GetFiles(StrDocPath, "*" + StrExt)
-                RetInt = FileArray.Length
-                For cnt = 0 To RetInt - 1
+                For cnt = 0 To FileArray.Length - 1
                     ' Notes are copied, not moved, so the originals stay in the old folder. A
                     ' separator is added because the chosen folder may not end with one.
-                    FileCopy(FileArray.GetValue(cnt), strFolder + "\" + FileNameWithoutExtension(FileArray.GetValue(cnt)) + ".rtf")
+                    FileCopy(FileArray(cnt), strFolder + "\" + FileNameWithoutExtension(FileArray(cnt)) + ".rtf")
                 Next
 
                 MsgBox("The location of of your documents has been changed from " + StrDocPath + " to " + strFolder + ".")
