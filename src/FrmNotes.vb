@@ -178,17 +178,17 @@ Public Class FrmNotes
     Private Sub FileList_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FileList.DragDrop
         Dim Count As Integer
         Dim fileName As String
-        Dim filetypes() As String
+        Dim droppedFiles() As String
         ' At most 51 dropped files are handled (indexes 0 to 50). The loop leaves early once the
         ' index passes the last dropped file.
         For Count = 0 To 50
             If e.Data.GetDataPresent(DataFormats.FileDrop) Then
-                filetypes = e.Data.GetData(DataFormats.FileDrop)
-                If Count > UBound(filetypes) Then Exit For
-                fileName = FileNameWithoutExtension(filetypes(Count))
+                droppedFiles = e.Data.GetData(DataFormats.FileDrop)
+                If Count > UBound(droppedFiles) Then Exit For
+                fileName = FileNameWithoutExtension(droppedFiles(Count))
                 ' A note of the same name is replaced only when the user agrees.
                 If Not File.Exists(StrDocPath & fileName & ".rtf") OrElse MsgBox("A note named " + fileName + " already exists. Do you want to replace it?", vbQuestion + vbYesNo, "Replace Note?") = vbYes Then
-                    FileCopy(filetypes(Count), StrDocPath & fileName & ".rtf")
+                    FileCopy(droppedFiles(Count), StrDocPath & fileName & ".rtf")
                 End If
             End If
             Call BuildList()
